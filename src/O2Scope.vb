@@ -1,0 +1,3 @@
+Public Class O2Scope
+
+End Class
