@@ -32,7 +32,7 @@ Partial Public Class PowShft
 
         ' This call is required by the designer.
         InitializeComponent()
-        calfile = "C:\Focus\SCom.CSV"
+        calfile = "C:\Zentrix\SCom.CSV"
         calrev = 2
 
         If IO.File.Exists(calfile) Then
