@@ -461,7 +461,7 @@ Partial Public Class PowShft
         Fo2.TBO2h.Text = ((o2hv * 5) / 255).ToString("N2")
         Fo2.TBO2s.Text = ((o2sv * 5) / 255).ToString("N2")
         Fo2.TBO2p.Text = CStr(o2p * 100)
-        Fo2.TBO2d.Text = CStr(o2d)
+        Fo2.TBO2d.Text = CStr(200 - o2d)
 
         If tb(0, 5) <> tb(0, 1) Then
             Fo2.TBTPSi.Text = ((100 * (tpsi - tb(0, 1))) _
