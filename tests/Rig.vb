@@ -176,7 +176,8 @@ Public Class Rig
                 Prompts.Add(window.Controls.OfType(Of Label)().First().Text)
                 window.Controls.OfType(Of TextBox)().First().Text = If(Answers.Count > 0, Answers.Dequeue(), "")
             End If
-            buttons.First().PerformClick()
+            Dim ok = If(buttons.FirstOrDefault(Function(b) b.Text = "Open"), buttons.First())
+            ok.PerformClick()
         Next
     End Sub
 
