@@ -13,9 +13,7 @@ Public Class CalibrationTests
 
     <Fact>
     Public Sub TpsAutoCal_SendsBreakpointsOfTheSeenSpan()
-        Using rig As New Rig
-            rig.Settings(auto:=True)
-            rig.Start()
+        Using rig As New Rig(running:=True)
             rig.Click("ButTPSCal")
             Sweep(rig)
             Assert.Contains(rig.Cmd("vL", 0, 30, 40, 70, 190, 230, "V"), rig.Take())
@@ -25,9 +23,7 @@ Public Class CalibrationTests
 
     <Fact>
     Public Sub TpsManualCal_ShowsVoltsAndSendsThemBackOnOk()
-        Using rig As New Rig
-            rig.Settings(auto:=True)
-            rig.Start()
+        Using rig As New Rig(running:=True)
             rig.Click("ButTPSMan")
             Dim dialog = rig.Dialog(Of FTPSMAN)()
             Assert.Equal({"0.39", "0.59", "1.18", "3.53", "4.31"}, Enumerable.Range(1, 5).Select(Function(i) rig.Text("TBR" & i, dialog)))
@@ -48,9 +44,7 @@ Public Class CalibrationTests
 
     <Fact>
     Public Sub MasterAutocal_WalksThePhasesAndSendsTheBlocks()
-        Using rig As New Rig
-            rig.Settings(auto:=True)
-            rig.Start()
+        Using rig As New Rig(running:=True)
             rig.Click("bac")
             Assert.Equal("ABORT", rig.Text("bac"))
             Dim phases As New List(Of String)

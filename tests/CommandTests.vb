@@ -1,9 +1,7 @@
 Public Class CommandTests
     <Fact>
     Public Sub SendBox_SendsTheTextWithALineEndAndClears()
-        Using rig As New Rig
-            rig.Settings(auto:=True)
-            rig.Start()
+        Using rig As New Rig(running:=True)
             rig.Ctl(Of TextBox)("Sbox").Text = "hello"
             Assert.Equal("hello" & vbLf, rig.Take())
             Assert.Equal("", rig.Text("Sbox"))
@@ -12,9 +10,7 @@ Public Class CommandTests
 
     <Fact>
     Public Sub Verbose_SendsLowerAndUpperVInTurn()
-        Using rig As New Rig
-            rig.Settings(auto:=True)
-            rig.Start()
+        Using rig As New Rig(running:=True)
             rig.Click("Verbose")
             Assert.Equal("v", rig.Take())
             rig.Click("Verbose")
@@ -24,9 +20,7 @@ Public Class CommandTests
 
     <Fact>
     Public Sub ChangePort_AsksPortAndBaudAndReopens()
-        Using rig As New Rig
-            rig.Settings(auto:=True)
-            rig.Start()
+        Using rig As New Rig(running:=True)
             rig.Answers.Enqueue("7")
             rig.Answers.Enqueue("38400")
             rig.Click("ButPort")
@@ -39,9 +33,7 @@ Public Class CommandTests
 
     <Fact>
     Public Sub ChangePort_ToAnUnavailablePortWithNoBaud_GivesAMessageAnd9600()
-        Using rig As New Rig
-            rig.Settings(auto:=True)
-            rig.Start()
+        Using rig As New Rig(running:=True)
             rig.Answers.Enqueue("8")
             rig.Answers.Enqueue("")
             rig.Click("ButPort")
@@ -52,9 +44,7 @@ Public Class CommandTests
 
     <Fact>
     Public Sub ModeButtons_SendTheirCommandsByTheReportedState()
-        Using rig As New Rig
-            rig.Settings(auto:=True)
-            rig.Start()
+        Using rig As New Rig(running:=True)
             Dim buttons = {"ButRPM", "ButBoost", "Button1", "ButEnable", "ButDelphi", "BBut", "ButRpmF"}
             For Each name In {"ButO2", "ButO2", "ButO2"}.Concat(buttons)
                 rig.Click(name)
@@ -70,9 +60,7 @@ Public Class CommandTests
 
     <Fact>
     Public Sub MapUpAndDown_SendMAndTheNewMapIsLoaded()
-        Using rig As New Rig
-            rig.Settings(auto:=True)
-            rig.Start()
+        Using rig As New Rig(running:=True)
             rig.Click("ButMapUp")
             rig.Click("ButMapDn")
             Assert.Equal("Mm", rig.Take())
@@ -84,9 +72,7 @@ Public Class CommandTests
 
     <Fact>
     Public Sub StretchBars_SendTheirValueAndShowIt()
-        Using rig As New Rig
-            rig.Settings(auto:=True)
-            rig.Start()
+        Using rig As New Rig(running:=True)
             For bin = 1 To 5
                 rig.Ctl(Of VScrollBar)("VScrollBar" & bin).Value = 55 + bin
                 Assert.Equal(Rig.Cmd("F", 1, bin, 200 - bin), rig.Take())
@@ -97,9 +83,7 @@ Public Class CommandTests
 
     <Fact>
     Public Sub Reload_AsksBlock0AndTheMapAndShowsThem()
-        Using rig As New Rig
-            rig.Settings(auto:=True)
-            rig.Start()
+        Using rig As New Rig(running:=True)
             rig.Blocks(0) = {10, 20, 50, 110, 210}
             rig.Blocks(1) = {0, 100, 150, 200, 255}
             rig.Click("ButRelo")
@@ -112,9 +96,7 @@ Public Class CommandTests
 
     <Fact>
     Public Sub PlusAndMinus_SendTheirSignAndReload()
-        Using rig As New Rig
-            rig.Settings(auto:=True)
-            rig.Start()
+        Using rig As New Rig(running:=True)
             rig.Click("ButPlus")
             Assert.Equal(Rig.Cmd("+v", "D", 0, "D", 1, "V"), rig.Take())
             rig.Blocks(1) = {1, 2, 3, 4, 5}

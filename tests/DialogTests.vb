@@ -18,12 +18,10 @@ Public Class DialogTests
     Private Shared ReadOnly OverRev As String() = {"TBv1", "TBV2", "TbV3", "TBV4", "TBV5"}
 
     Private Shared Function RpmRig() As Rig
-        Dim rig As New Rig
+        Dim rig As New Rig(running:=True)
         rig.Blocks(12) = {20, 40, 60, 80, 100}
         rig.Blocks(13) = {100, 120, 80, 100, 100}
         rig.Blocks(9) = {128, 59, 25, 100, 100}
-        rig.Settings(auto:=True)
-        rig.Start()
         Return rig
     End Function
 
@@ -96,12 +94,10 @@ Public Class DialogTests
     End Sub
 
     Private Shared Function O2Rig() As Rig
-        Dim rig As New Rig
+        Dim rig As New Rig(running:=True)
         rig.Blocks(10) = {30, 200, 250, 10, 0}
         rig.Blocks(11) = {5, 45, 15, 105, 28}
         rig.Blocks(16) = {100, 100, 100, 120, 200}
-        rig.Settings(auto:=True)
-        rig.Start()
         Return rig
     End Function
 
@@ -169,11 +165,9 @@ Public Class DialogTests
     End Sub
 
     Private Shared Function BoostRig() As Rig
-        Dim rig As New Rig
+        Dim rig As New Rig(running:=True)
         rig.Blocks(14) = {51, 102, 153, 204, 255}
         rig.Blocks(15) = {100, 110, 120, 130, 140}
-        rig.Settings(auto:=True)
-        rig.Start()
         Return rig
     End Function
 

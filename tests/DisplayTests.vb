@@ -1,9 +1,7 @@
 Public Class DisplayTests
     <Fact>
     Public Sub Frame_IsShownOnEveryGaugeAndLabel()
-        Using rig As New Rig
-            rig.Settings(auto:=True)
-            rig.Start()
+        Using rig As New Rig(running:=True)
             ' Map 2 with the RPM, boost and Strech bits, over-rev on, Delphi with O2 hot and new.
             rig.Frame(speed:=8000, tps:=120, pw:=2500, o2:=128, o2Stat:=1 Or 8 Or 32, maps:=2 Or 32 Or 64 Or 128, revstat:=64, o22:=51)
             Assert.Equal("8000", rig.Text("Lrpm"))
@@ -36,9 +34,7 @@ Public Class DisplayTests
 
     <Fact>
     Public Sub Frame_OutOfStep_IsBroughtBackIntoStep()
-        Using rig As New Rig
-            rig.Settings(auto:=True)
-            rig.Start()
+        Using rig As New Rig(running:=True)
             rig.Send(New Byte() {1, 2, 3}.Concat(Rig.FrameBytes(speed:=1000)).ToArray())
             rig.Frame(speed:=5000)
             Assert.Equal("5000", rig.Text("Lrpm"))
@@ -47,22 +43,19 @@ Public Class DisplayTests
 
     <Fact>
     Public Sub Frame_WithEqualThrottleEnds_LeavesThePercentAsItWas()
-        Using rig As New Rig
+        Using rig As New Rig(running:=True)
             rig.Blocks(0) = {100, 100, 100, 100, 100}
-            rig.Settings(auto:=True)
-            rig.Start()
+            rig.Click("ButRelo")
             rig.Frame(tps:=150)
-            Assert.Equal("NA", rig.Text("Ltps"))
-            Assert.Equal("NA", rig.Text("LT3"))
-            Assert.Equal(0, rig.Ctl(Of ProgressBar)("PBTPS").Value)
+            Assert.Equal("50%", rig.Text("Ltps"))
+            Assert.Equal("20", rig.Text("LT3"))
+            Assert.Equal(50, rig.Ctl(Of ProgressBar)("PBTPS").Value)
         End Using
     End Sub
 
     <Fact>
     Public Sub Watchdog_SendsVWhenNoFrameCameFor3Seconds()
-        Using rig As New Rig
-            rig.Settings(auto:=True)
-            rig.Start()
+        Using rig As New Rig(running:=True)
             rig.Pause(2)
             Assert.Equal("", rig.Take())
             rig.Pause(1.5)

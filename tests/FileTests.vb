@@ -3,9 +3,7 @@ Public Class FileTests
 
     <Fact>
     Public Sub SaveCalibration_WritesTheRowsReadFromTheStrecher()
-        Using rig As New Rig
-            rig.Settings(auto:=True)
-            rig.Start()
+        Using rig As New Rig(running:=True)
             rig.Answers.Enqueue("cal.csv")
             rig.Answers.Enqueue("my calibration")
             rig.Click("ButSave")

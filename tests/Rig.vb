@@ -25,7 +25,8 @@ Public Class Rig
     Private taken As Integer
     Private WithEvents dialogTimer As New Timer With {.Interval = 50}
 
-    Public Sub New()
+    ''' <summary>Running: the program has started on its saved port and settled.</summary>
+    Public Sub New(Optional running As Boolean = False)
         IO.Directory.CreateDirectory(Folder)
         Environment.CurrentDirectory = Folder
         socat = Process.Start(New ProcessStartInfo("socat", "pty,link=COM" & Port & ",raw,echo=0 pty,link=FAR,raw,echo=0") With {.WorkingDirectory = Folder, .UseShellExecute = False})
@@ -41,12 +42,16 @@ Public Class Rig
         Dim reader As New Threading.Thread(AddressOf Listen) With {.IsBackground = True}
         reader.Start()
         dialogTimer.Start()
+        If running Then
+            Settings(auto:=True)
+            Start()
+        End If
     End Sub
 
     ''' <summary>Writes the settings file the way Exit does.</summary>
-    Public Sub Settings(auto As Boolean, Optional port As Integer = Rig.Port, Optional revision As Integer = 2, Optional saveFile As String = "C:\Zentrix\Strecher.CSV", Optional logFile As String = "C:\Zentrix\PSLog.CSV")
+    Public Sub Settings(auto As Boolean, Optional port As Integer = Rig.Port, Optional revision As Integer = 2, Optional saveFile As String = "C:\Zentrix\Strecher.CSV")
         IO.File.WriteAllText("C:\Zentrix\SCom.CSV", String.Join(vbCrLf, "Zentrix Sercoms Prog Rev, " & revision, "Version, FuelStrecher",
-            "Com Port, " & port, "BaudRate, 19200", "Save File," & saveFile, "Logging File," & logFile, "Auto Port," & auto, "Reserved,0") & vbCrLf)
+            "Com Port, " & port, "BaudRate, 19200", "Save File," & saveFile, "Logging File,C:\Zentrix\PSLog.CSV", "Auto Port," & auto, "Reserved,0") & vbCrLf)
     End Sub
 
     ''' <summary>

@@ -3,9 +3,7 @@ Imports System.Windows.Forms.DataVisualization.Charting
 Public Class ViewTests
     <Fact>
     Public Sub ScopeView_DrawsSevenTracesOfTheFramesAndCloses()
-        Using rig As New Rig
-            rig.Settings(auto:=True)
-            rig.Start()
+        Using rig As New Rig(running:=True)
             rig.Click("ButScope")
             Dim scope = rig.Dialog(Of Fscope)()
             rig.Frame(speed:=5000, tps:=60, pw:=2000, o2:=128)
@@ -21,9 +19,7 @@ Public Class ViewTests
 
     <Fact>
     Public Sub O2Graph_PlotsO2AgainstTpsWithEnvelopes_AndTheButtonHidesAndClears()
-        Using rig As New Rig
-            rig.Settings(auto:=True)
-            rig.Start()
+        Using rig As New Rig(running:=True)
             rig.Click("Button3")
             Dim graph = rig.Dialog(Of O2Scope)()
             For i = 1 To 10
@@ -42,9 +38,7 @@ Public Class ViewTests
 
     <Fact>
     Public Sub Logging_AsksTheFileWritesHeaderAndRowsAndClosesWhenUnchecked()
-        Using rig As New Rig
-            rig.Settings(auto:=True)
-            rig.Start()
+        Using rig As New Rig(running:=True)
             rig.Answers.Enqueue("log.csv")
             rig.Ctl(Of CheckBox)("CBLog").Checked = True
             rig.Frame()
