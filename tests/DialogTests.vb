@@ -1,5 +1,3 @@
-Imports System.Windows.Forms.DataVisualization.Charting
-
 Public Class DialogTests
     Private Shared Function Texts(rig As Rig, owner As Form, ParamArray names As String()) As String()
         Return names.Select(Function(n) rig.Text(n, owner)).ToArray()

@@ -1,5 +1,3 @@
-Imports System.Windows.Forms.DataVisualization.Charting
-
 Public Class ViewTests
     <Fact>
     Public Sub ScopeView_DrawsSevenTracesOfTheFramesAndCloses()
