@@ -7,7 +7,7 @@ Public Class CalibrationTests
             Dim tps = If(n Mod 2 = 0, 30, 230)
             rig.Frame(speed:=If(tps = 230, 9000, 2000), tps:=tps, pw:=If(tps = 230, 3000, 1000))
             n += 1
-            rig.Pause(0.2)
+            rig.Pause(0.1)
         End While
     End Sub
 

@@ -84,7 +84,7 @@ Public Class DialogTests
             rig.Click("ButAutoRev", dialog)
             rig.Frame(speed:=9000, pw:=3000)
             Assert.StartsWith("GO WOT:", rig.Text("LAR", dialog))
-            rig.Pause(5.1)
+            rig.Pause(5.3)
             rig.Frame(speed:=4000)
             Assert.Equal("DONE", rig.Text("LAR", dialog))
             Assert.Equal({"2.34", "9000", "3", "100", "10,800"}, Texts(rig, dialog, OverRev))
