@@ -25,16 +25,15 @@ Public Class SerialPort
     Private port As IO.FileStream
     Private ReadOnly inBuffer As New Collections.Generic.Queue(Of Byte)
     Private bytesTaken As Long
-    Private arrived As New Threading.AutoResetEvent(False)
-    Private reader, raiser As Threading.Thread
+    Private ReadOnly arrived As New Threading.AutoResetEvent(False)
+    Private reader As Threading.Thread
 
     Public Sub Open()
-        If port IsNot Nothing Then Throw New InvalidOperationException("The port is already open.")
         port = New IO.FileStream(PortName, IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.ReadWrite, 1)
         Dim stream = port
         reader = New Threading.Thread(Sub() ReadLoop(stream)) With {.IsBackground = True}
-        raiser = New Threading.Thread(Sub() RaiseLoop(stream)) With {.IsBackground = True}
         reader.Start()
+        Dim raiser As New Threading.Thread(Sub() RaiseLoop(stream)) With {.IsBackground = True}
         raiser.Start()
     End Sub
 
