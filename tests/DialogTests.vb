@@ -11,6 +11,15 @@ Public Class DialogTests
         Return String.Join(" ", rig.Ctl(Of Chart)("Chart1", owner).Series(0).Points.Select(Function(p) p.X & "," & p.Y))
     End Function
 
+    ' Opens the dialog again and aborts it: only "V", which restarts the stream, goes out.
+    Private Shared Sub AbortSendsNothing(rig As Rig, open As String, dialog As Form)
+        rig.Click(open)
+        rig.Take()
+        rig.Click("Button1", dialog)
+        Assert.False(dialog.Visible)
+        Assert.Equal("V", rig.Take())
+    End Sub
+
     Private Shared ReadOnly Bins As String() = {"TBR1", "TBR2", "TBR3", "TBR4", "TBR5"}
     Private Shared ReadOnly Factors As String() = {"TBRF1", "TBRF2", "TBRF3", "TBRF4", "TBRF5"}
     Private Shared ReadOnly OverRev As String() = {"TBv1", "TBV2", "TbV3", "TBV4", "TBV5"}
@@ -39,11 +48,7 @@ Public Class DialogTests
             Assert.False(dialog.Visible)
             Assert.Equal(rig.Cmd("L", 12, 20, 45, 60, 80, 100, "L", 13, 100, 110, 80, 100, 100, "L", 9, 128, 59, 25, 100, 100, "V"), rig.Take())
 
-            rig.Click("ButRPMFact")
-            rig.Take()
-            rig.Click("Button1", dialog)
-            Assert.False(dialog.Visible)
-            Assert.Equal("V", rig.Take())
+            AbortSendsNothing(rig, "ButRPMFact", dialog)
         End Using
     End Sub
 
@@ -114,11 +119,7 @@ Public Class DialogTests
             Dim blocks = rig.Cmd("L", 10, 30, 200, 250, 10, 0, "L", 11, 5, 45, 15, 105, 28, "L", 16, 100, 100, 100, 120, 200, "L", 17, 15, 15, 15, 15, 15, "V")
             Assert.Equal(blocks, rig.Take())
 
-            rig.Click("ButO2F")
-            rig.Take()
-            rig.Click("Button1", dialog)
-            Assert.False(dialog.Visible)
-            Assert.Equal("V", rig.Take())
+            AbortSendsNothing(rig, "ButO2F", dialog)
 
             rig.Blocks(11) = {1, 2, 3, 4, 5}
             rig.Blocks(16) = {0, 0, 0, 0, 0}
@@ -183,11 +184,7 @@ Public Class DialogTests
             Assert.False(dialog.Visible)
             Assert.Equal(rig.Cmd("L", 14, 51, 102, 153, 204, 255, "L", 15, 100, 115, 120, 130, 140, "V"), rig.Take())
 
-            rig.Click("ButBoostFact")
-            rig.Take()
-            rig.Click("Button1", dialog)
-            Assert.False(dialog.Visible)
-            Assert.Equal("V", rig.Take())
+            AbortSendsNothing(rig, "ButBoostFact", dialog)
         End Using
     End Sub
 
