@@ -507,7 +507,11 @@ Partial Public Class PowShft
     ''' </summary>
     Private Sub Timer1_Tick(sender As Object, e As System.EventArgs) Handles Timer1.Tick
         'This is a watchdog timer. It issues a verbose command when it times out.
-        COMport.Write("V")
+        Try
+            ' Errors are ignored so the watchdog goes on while the port is closed.
+            COMport.Write("V")
+        Catch ex As Exception
+        End Try
         verb = True
 
     End Sub

@@ -21,6 +21,8 @@ Public Class CommandTests
     <Fact>
     Public Sub ChangePort_AsksPortAndBaudAndReopens()
         Using rig As New Rig(running:=True)
+            ' Longer than the watchdog's 3 s at each question, while the port is closed.
+            rig.Think = 4
             rig.Answers.Enqueue("7")
             rig.Answers.Enqueue("38400")
             rig.Click("ButPort")
@@ -28,17 +30,27 @@ Public Class CommandTests
             Assert.Equal({"7", "38400"}, {rig.Text("Lport"), rig.Text("Lbaud")})
             rig.Click("Verbose")
             Assert.Equal("v", rig.Take())
+            rig.Pause(3.5)
+            Assert.Contains("V", rig.Take())
         End Using
     End Sub
 
     <Fact>
     Public Sub ChangePort_ToAnUnavailablePortWithNoBaud_GivesAMessageAnd9600()
         Using rig As New Rig(running:=True)
+            rig.Think = 4
             rig.Answers.Enqueue("8")
             rig.Answers.Enqueue("")
             rig.Click("ButPort")
             Assert.StartsWith("Com port  8 is unavailable.", rig.Messages.Single())
             Assert.Equal({"8", "9600"}, {rig.Text("Lport"), rig.Text("Lbaud")})
+            ' The watchdog goes on, and once the port is back its "V" reaches the Strecher.
+            rig.Think = 0
+            rig.Answers.Enqueue("7")
+            rig.Answers.Enqueue("")
+            rig.Click("ButPort")
+            rig.Pause(3.5)
+            Assert.Contains("V", rig.Take())
         End Using
     End Sub
 

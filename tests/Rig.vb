@@ -17,6 +17,8 @@ Public Class Rig
     ''' <summary>While set, "V" is answered with one byte, as the start waits for.</summary>
     Public AnswerV As Boolean = True
     Public Silent As Boolean
+    ''' <summary>Seconds a person takes at each question box before answering it.</summary>
+    Public Think As Double
     Public Form As PowShft
 
     Private ReadOnly socat As Process
@@ -24,6 +26,7 @@ Public Class Rig
     Private ReadOnly got As New List(Of Byte)
     Private taken As Integer
     Private WithEvents dialogTimer As New Timer With {.Interval = 50}
+    Private ReadOnly shownAt As New Dictionary(Of Form, Date)
 
     ''' <summary>Running: the program has started on its saved port and settled.</summary>
     Public Sub New(Optional running As Boolean = False)
@@ -173,6 +176,8 @@ Public Class Rig
 
     Private Sub AnswerDialogs() Handles dialogTimer.Tick
         For Each window In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
+            If Not shownAt.ContainsKey(window) Then shownAt(window) = Date.Now
+            If Date.Now < shownAt(window).AddSeconds(Think) Then Continue For
             Dim buttons = window.Controls.OfType(Of Button)().ToList()
             Dim message = window.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
             If message IsNot Nothing Then
