@@ -97,7 +97,8 @@ skipdefault:
             For Each port As String In My.Computer.Ports.SerialPortNames
                 serports = serports & port & ", "
             Next
-            compt = InputBox("Auto Com Port Open is OFF." & Chr(13) & "Available Ports: " & serports, "Enter New Com Port #", compt, 5, 5)
+            ' Val turns an empty or cancelled entry into 0, a port that then fails to open.
+            compt = Val(InputBox("Auto Com Port Open is OFF." & Chr(13) & "Available Ports: " & serports, "Enter New Com Port #", compt, 5, 5))
             comstr = "COM" & LTrim(Str(compt))
         End If
         COMport.PortName = comstr
@@ -110,15 +111,20 @@ skipdefault:
         Catch ex As Exception
             ' Clears the list, which may already be filled by the auto-port prompt, so ports are
             ' not listed twice.
+askport:
             serports = ""
             For Each port As String In My.Computer.Ports.SerialPortNames
                 serports = serports & port & ", "
             Next
-            compt = InputBox(comstr & " Does Not Exist." & Chr(13) & "Available Ports: " & serports, "Enter New Com Port #", 1, 5, 5)
+            compt = Val(InputBox(comstr & " Does Not Exist." & Chr(13) & "Available Ports: " & serports, "Enter New Com Port #", 1, 5, 5))
             comstr = "COM" & LTrim(Str(compt))
             COMport.PortName = comstr
-            ' A second failure here is not caught and propagates out of New.
-            COMport.Open()
+            ' A port that fails again is asked for again.
+            Try
+                COMport.Open()
+            Catch ex2 As Exception
+                GoTo askport
+            End Try
             COMport.DiscardInBuffer()
         End Try
         COMport.ReadTimeout = 1000

@@ -18,10 +18,13 @@ Public Class StartTests
     Public Sub Start_WithoutGoodSettings_GivesANoticeUsesDefaultsAndAsksThePort(wrongRevision As Boolean, notice As String)
         Using rig As New Rig
             If wrongRevision Then rig.Settings(auto:=True, revision:=1)
+            ' An empty answer, as Cancel gives, is port 0, which does not open: it is asked again.
+            rig.Answers.Enqueue("")
             rig.Answers.Enqueue("7")
             rig.Start(settle:=False)
             Assert.Equal({notice}, rig.Messages)
-            Assert.StartsWith("Auto Com Port Open is OFF.", rig.Prompts.Single())
+            Assert.StartsWith("Auto Com Port Open is OFF.", rig.Prompts(0))
+            Assert.StartsWith("COM0 Does Not Exist.", rig.Prompts(1))
             Assert.Contains("V", rig.Take())
             Assert.Equal("9600", rig.Text("Lbaud"))
         End Using
@@ -31,9 +34,12 @@ Public Class StartTests
     Public Sub Start_OnAPortThatDoesNotExist_AsksAgain()
         Using rig As New Rig
             rig.Settings(auto:=True, port:=8)
+            rig.Answers.Enqueue("9")
             rig.Answers.Enqueue("7")
             rig.Start(settle:=False)
-            Assert.StartsWith("COM8 Does Not Exist.", rig.Prompts.Single())
+            Assert.Equal(2, rig.Prompts.Count)
+            Assert.StartsWith("COM8 Does Not Exist.", rig.Prompts(0))
+            Assert.StartsWith("COM9 Does Not Exist.", rig.Prompts(1))
             Assert.Contains("V", rig.Take())
             Assert.Equal("7", rig.Text("Lport"))
         End Using
