@@ -12,7 +12,8 @@ Partial Public Class PowShft
             serports = serports & sp & ", "
         Next
         COMport.Close()
-        compt = InputBox("Available Ports: " & serports, "Enter New Com Port #", 1, 5, 5)
+        ' Val turns an empty, cancelled or non-numeric entry into 0, which fails to open below.
+        compt = Val(InputBox("Available Ports: " & serports, "Enter New Com Port #", 1, 5, 5))
         comstr = "COM" & LTrim(Str(compt))
         COMport.PortName = comstr
         comstr = "COM" & LTrim(Str(compt))

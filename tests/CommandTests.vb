@@ -39,11 +39,12 @@ Public Class CommandTests
     Public Sub ChangePort_ToAnUnavailablePortWithNoBaud_GivesAMessageAnd9600()
         Using rig As New Rig(running:=True)
             rig.Think = 4
-            rig.Answers.Enqueue("8")
+            ' An empty port, as Cancel gives, is port 0, which is unavailable.
+            rig.Answers.Enqueue("")
             rig.Answers.Enqueue("")
             rig.Click("ButPort")
-            Assert.StartsWith("Com port  8 is unavailable.", rig.Messages.Single())
-            Assert.Equal({"8", "9600"}, {rig.Text("Lport"), rig.Text("Lbaud")})
+            Assert.StartsWith("Com port  0 is unavailable.", rig.Messages.Single())
+            Assert.Equal({"0", "9600"}, {rig.Text("Lport"), rig.Text("Lbaud")})
             ' The watchdog goes on, and once the port is back its "V" reaches the Strecher.
             rig.Think = 0
             rig.Answers.Enqueue("7")
