@@ -9,9 +9,12 @@ Partial Public Class PowShft
         ' Keeps the previous reading before this frame overwrites tps.
         tpso = tps
         ' Stop then Start restarts the interval, so Timer1_Tick only fires after a full interval
-        ' with no frame.
-        Timer1.Stop()
-        Timer1.Start()
+        ' with no frame. A timer that Verbose stopped stays stopped until the stream is asked for
+        ' again (verb).
+        If Timer1.Enabled Or verb Then
+            Timer1.Stop()
+            Timer1.Start()
+        End If
         '''''''''''''''''''''''''time stuff
 
         If first And verb = False Then 'this forces a verbose mode on the first pass.
@@ -577,15 +580,18 @@ Partial Public Class PowShft
     End Sub
 
     ''' <summary>
-    ''' Lowercase v stops the stream and uppercase V starts it.
+    ''' Lowercase v stops the stream and uppercase V starts it. The watchdog stops and starts with
+    ''' it, so it does not undo the stop.
     ''' </summary>
     Private Sub Verbose_Click(sender As System.Object, e As System.EventArgs) Handles Verbose.Click
         If verb Then
             COMport.Write("v")
             verb = False
+            Timer1.Stop()
         Else
             COMport.Write("V")
             verb = True
+            Timer1.Start()
         End If
     End Sub
 

@@ -13,6 +13,9 @@ Public Class CommandTests
         Using rig As New Rig(running:=True)
             rig.Click("Verbose")
             Assert.Equal("v", rig.Take())
+            ' The watchdog does not undo the stop.
+            rig.Pause(3.5)
+            Assert.Equal("", rig.Take())
             rig.Click("Verbose")
             Assert.Equal("V", rig.Take())
         End Using
@@ -28,8 +31,7 @@ Public Class CommandTests
             rig.Click("ButPort")
             Assert.StartsWith("Available Ports:", rig.Prompts(0))
             Assert.Equal({"7", "38400"}, {rig.Text("Lport"), rig.Text("Lbaud")})
-            rig.Click("Verbose")
-            Assert.Equal("v", rig.Take())
+            rig.Take()
             rig.Pause(3.5)
             Assert.Contains("V", rig.Take())
         End Using
