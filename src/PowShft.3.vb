@@ -376,10 +376,12 @@ Partial Public Class PowShft
             End If
             '''''''''''''''''''''''''''''''''''''''
             If CBLog.Checked Then
-                ' The first checked frame asks for a file name and writes the header. Later frames
-                ' append one row, with columns in header order. Unchecking closes file 2.
+                ' The first checked frame asks for a file name and writes the header; an empty or
+                ' cancelled entry keeps the last name. Later frames append one row, with columns in
+                ' header order. Unchecking closes file 2.
                 If Not log Then
-                    fileLog = InputBox("Currently Logging to: " & fileLog, "Enter New Log Fielname ", fileLog)
+                    stemp = InputBox("Currently Logging to: " & fileLog, "Enter New Log Fielname ", fileLog)
+                    If stemp <> "" Then fileLog = stemp
                     FileClose(2)
                     FileOpen(2, fileLog, OpenMode.Output)
                     WriteLine(2, "Zentrix Instruments Power Strecher Data Logging File of: " & Now)

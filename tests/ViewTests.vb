@@ -49,6 +49,15 @@ Public Class ViewTests
             Assert.StartsWith("""Zentrix Instruments Power Strecher Data Logging File of: ", lines(0))
             Assert.Equal("""Time"",""Speed"",""TPS"",""PW"",""Strech"",""O2-1"",""O2-2"",""O2 Syn"",""Boost"",""Vbatt"",""O2Stat"",""MapStat""", lines(2))
             Assert.Equal({"4000", """1.00""", "2000", """100.00"""}, lines(3).Split(","c).Skip(1).Take(4))
+
+            ' An empty answer, as Cancel gives, logs to the last file again and asks no more.
+            rig.Ctl(Of CheckBox)("CBLog").Checked = True
+            rig.Frame()
+            rig.Frame(speed:=6000)
+            rig.Ctl(Of CheckBox)("CBLog").Checked = False
+            rig.Frame()
+            Assert.Equal(2, rig.Prompts.Count)
+            Assert.Equal("6000", IO.File.ReadAllLines("log.csv")(3).Split(","c)(1))
         End Using
     End Sub
 End Class
