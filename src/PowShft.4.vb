@@ -353,6 +353,10 @@ Partial Public Class PowShft
                     MsgBox("Serial Com Problem RPM Bins.")
                     COMport.Write("V")
                     verb = True
+                    ' Nothing more is read, so no byte of the restarted stream is taken for a
+                    ' value.
+                    frpm.Hide()
+                    Exit Sub
                 End Try
             Next
 
@@ -368,6 +372,8 @@ Partial Public Class PowShft
                     MsgBox("Serial Com Problem RPM Facts.")
                     COMport.Write("V")
                     verb = True
+                    frpm.Hide()
+                    Exit Sub
 
                 End Try
             Next
@@ -399,6 +405,8 @@ Partial Public Class PowShft
                     MsgBox("Serial Com Problem Rev Limit.")
                     COMport.Write("V")
                     verb = True
+                    frpm.Hide()
+                    Exit Sub
                 End Try
             Next
 

@@ -154,12 +154,15 @@ Public Class DialogTests
     End Sub
 
     <Fact>
-    Public Sub O2Setup_WithASilentStrecher_GivesAMessage()
+    Public Sub O2SetupAndRpmFactors_WithASilentStrecher_GiveOneMessageAndClose()
         Using rig = O2Rig()
             rig.Silent = True
             rig.Click("ButO2F")
             Assert.Equal({"Serial Com Problem O2 TPS numbers."}, rig.Messages)
             Assert.False(rig.Dialog(Of FO2)().Visible)
+            rig.Click("ButRPMFact")
+            Assert.Equal({"Serial Com Problem O2 TPS numbers.", "Serial Com Problem RPM Bins."}, rig.Messages)
+            Assert.False(rig.Dialog(Of Frpm)().Visible)
         End Using
     End Sub
 
