@@ -243,15 +243,15 @@ Partial Public Class PowShft
                     If rpmredraw Then 'but on leaving the F box we redraw. rpmredraw is true.
                         rpmredraw = False
                         rb(1) = Val(frpm.TBR1.Text) / 100
-                        rf(1) = Val(frpm.TBRF1.Text) * 2 - 100
+                        rf(1) = Val(Replace(frpm.TBRF1.Text, ",", ".")) * 2 - 100
                         rb(2) = Val(frpm.TBR2.Text) / 100
-                        rf(2) = Val(frpm.TBRF2.Text) * 2 - 100
+                        rf(2) = Val(Replace(frpm.TBRF2.Text, ",", ".")) * 2 - 100
                         rb(3) = Val(frpm.TBR3.Text) / 100
-                        rf(3) = Val(frpm.TBRF3.Text) * 2 - 100
+                        rf(3) = Val(Replace(frpm.TBRF3.Text, ",", ".")) * 2 - 100
                         rb(4) = Val(frpm.TBR4.Text) / 100
-                        rf(4) = Val(frpm.TBRF4.Text) * 2 - 100
+                        rf(4) = Val(Replace(frpm.TBRF4.Text, ",", ".")) * 2 - 100
                         rb(5) = Val(frpm.TBR5.Text) / 100
-                        rf(5) = Val(frpm.TBRF5.Text) * 2 - 100
+                        rf(5) = Val(Replace(frpm.TBRF5.Text, ",", ".")) * 2 - 100
                         frpm.Chart1.Series(0).Points.Clear()
                         For i = 1 To 5
                             frpm.Chart1.Series(0).Points.AddXY(rb(i) * 100, rf(i) / 2 + 50)

@@ -261,16 +261,17 @@ Partial Public Class PowShft
             frpm.Hide()
             rb(1) = Math.Round(Val(frpm.TBR1.Text) / 100)
             ' Factors travel as percent * 2 - 100, so 100.0 is sent as 100 and 60.0 as 20. Bins
-            ' travel in hundreds of rpm, so 3500 is sent as 35.
-            rf(1) = Math.Round((Val(frpm.TBRF1.Text) * 2) - 100)
+            ' travel in hundreds of rpm, so 3500 is sent as 35. A decimal comma is read as a point,
+            ' since Val only accepts ".".
+            rf(1) = Math.Round((Val(Replace(frpm.TBRF1.Text, ",", ".")) * 2) - 100)
             rb(2) = Math.Round(Val(frpm.TBR2.Text) / 100)
-            rf(2) = Math.Round((Val(frpm.TBRF2.Text) * 2) - 100)
+            rf(2) = Math.Round((Val(Replace(frpm.TBRF2.Text, ",", ".")) * 2) - 100)
             rb(3) = Math.Round(Val(frpm.TBR3.Text) / 100)
-            rf(3) = Math.Round((Val(frpm.TBRF3.Text) * 2) - 100)
+            rf(3) = Math.Round((Val(Replace(frpm.TBRF3.Text, ",", ".")) * 2) - 100)
             rb(4) = Math.Round(Val(frpm.TBR4.Text) / 100)
-            rf(4) = Math.Round((Val(frpm.TBRF4.Text) * 2) - 100)
+            rf(4) = Math.Round((Val(Replace(frpm.TBRF4.Text, ",", ".")) * 2) - 100)
             rb(5) = Math.Round(Val(frpm.TBR5.Text) / 100)
-            rf(5) = Math.Round((Val(frpm.TBRF5.Text) * 2) - 100)
+            rf(5) = Math.Round((Val(Replace(frpm.TBRF5.Text, ",", ".")) * 2) - 100)
 
             ' Each bin is forced to be at least the one before it. A bin that drops below its
             ' neighbour becomes the previous bin + 1.
@@ -300,19 +301,19 @@ Partial Public Class PowShft
             COMport.Write(b, 0, 7)
             ' rb is reused for address 9 only after both bin and factor blocks have been sent.
             ' Volts scale as v * 255 / 5 (2.5 gives 128) and rpm as rpm / 100 - 1 (6000 gives 59).
-            rb(1) = Math.Round((Val(frpm.TBv1.Text) * 255) / 5)
+            rb(1) = Math.Round((Val(Replace(frpm.TBv1.Text, ",", ".")) * 255) / 5)
             rb(2) = Math.Round((Val(frpm.TBV2.Text) / 100) - 1)
-            rb(3) = Math.Round(Val(frpm.TbV3.Text) * 10)
-            rb(4) = Math.Round((Val(frpm.TBV4.Text) * 2) - 100)
+            rb(3) = Math.Round(Val(Replace(frpm.TbV3.Text, ",", ".")) * 10)
+            rb(4) = Math.Round((Val(Replace(frpm.TBV4.Text, ",", ".")) * 2) - 100)
             If rb(4) > 255 Then rb(4) = 255
 
             If Val(frpm.TBV5.Text) <> 0 Then
 
-                ' Val stops at the first comma, so the thousands separator that "n0" adds on
-                ' readback is stripped first. The limit is stored as 600000 / rpm, e.g. 6000 rpm
-                ' gives 100. A blank or "OFF" box gives 0, which is sent as 0 and read back as
-                ' "OFF".
-                rb(5) = Math.Round(600000 / Val(frpm.TBV5.Text.ToString.Replace(",", "")))
+                ' Val would misread the thousands separator that "n0" adds on readback ("," or "."
+                ' by the culture), so it is stripped first. The limit is stored as 600000 / rpm, e.g.
+                ' 6000 rpm gives 100. A blank or "OFF" box gives 0, which is sent as 0 and read
+                ' back as "OFF".
+                rb(5) = Math.Round(600000 / Val(frpm.TBV5.Text.ToString.Replace(Globalization.NumberFormatInfo.CurrentInfo.NumberGroupSeparator, "")))
                 If rb(5) > 255 Then rb(5) = 255
             Else
                 rb(5) = 0

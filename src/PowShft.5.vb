@@ -57,13 +57,13 @@ Partial Public Class PowShft
             ' send o2ref
             b(0) = 76
             b(1) = 16
-            ' Duties are sent doubled for half-unit steps, so 37.5 is sent as 75. The highest
-            ' entry that fits in a byte is 127.5.
-            b(2) = Val(Fo2.O2DC1.Text) * 2
-            b(3) = Val(Fo2.O2DC2.Text) * 2
-            b(4) = Val(Fo2.O2DC3.Text) * 2
-            b(5) = Val(Fo2.O2DC4.Text) * 2
-            b(6) = Val(Fo2.O2DC5.Text) * 2
+            ' Duties are sent doubled for half-unit steps, so 37.5 (or 37,5) is sent as 75. The
+            ' highest entry that fits in a byte is 127.5.
+            b(2) = Val(Replace(Fo2.O2DC1.Text, ",", ".")) * 2
+            b(3) = Val(Replace(Fo2.O2DC2.Text, ",", ".")) * 2
+            b(4) = Val(Replace(Fo2.O2DC3.Text, ",", ".")) * 2
+            b(5) = Val(Replace(Fo2.O2DC4.Text, ",", ".")) * 2
+            b(6) = Val(Replace(Fo2.O2DC5.Text, ",", ".")) * 2
             COMport.Write(b, 0, 7)
             Thread.Sleep(10)
             b(0) = 76
@@ -242,12 +242,12 @@ Partial Public Class PowShft
         If ftpsman.Visible = True Then  ' new values
             ftpsman.Hide()
             ' Volts become raw bytes here, the reverse of the display below. For example, 2.50
-            ' gives 127.5, which rounds to 128.
-            tb(0, 1) = CInt(Val(ftpsman.TBR1.Text) * 255 / 5)
-            tb(0, 2) = CInt(Val(ftpsman.TBR2.Text) * 255 / 5)
-            tb(0, 3) = CInt(Val(ftpsman.TBR3.Text) * 255 / 5)
-            tb(0, 4) = CInt(Val(ftpsman.TBR4.Text) * 255 / 5)
-            tb(0, 5) = CInt(Val(ftpsman.TBR5.Text) * 255 / 5)
+            ' (or 2,50) gives 127.5, which rounds to 128.
+            tb(0, 1) = CInt(Val(Replace(ftpsman.TBR1.Text, ",", ".")) * 255 / 5)
+            tb(0, 2) = CInt(Val(Replace(ftpsman.TBR2.Text, ",", ".")) * 255 / 5)
+            tb(0, 3) = CInt(Val(Replace(ftpsman.TBR3.Text, ",", ".")) * 255 / 5)
+            tb(0, 4) = CInt(Val(Replace(ftpsman.TBR4.Text, ",", ".")) * 255 / 5)
+            tb(0, 5) = CInt(Val(Replace(ftpsman.TBR5.Text, ",", ".")) * 255 / 5)
             SaveTPS()
         Else
             ftpsman.Show()

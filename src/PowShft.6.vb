@@ -4,17 +4,17 @@ Partial Public Class PowShft
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButBoostFact.Click
         If fboost.Visible Then
             fboost.Hide()
-            ' The text box holds volts from 0 to 5, stored as a byte count. For example, 2.5 V
-            ' times 51 gives 127.5, which rounds to 128 on assignment to Integer.
-            bb(1) = Val(fboost.TBR1.Text) * 255 / 5
+            ' The text box holds volts from 0 to 5, stored as a byte count. For example, 2.5 V (or
+            ' 2,5) times 51 gives 127.5, which rounds to 128 on assignment to Integer.
+            bb(1) = Val(Replace(fboost.TBR1.Text, ",", ".")) * 255 / 5
             bf(1) = Val(fboost.TBRF1.Text)
-            bb(2) = Val(fboost.TBR2.Text) * 255 / 5
+            bb(2) = Val(Replace(fboost.TBR2.Text, ",", ".")) * 255 / 5
             bf(2) = Val(fboost.TBRF2.Text)
-            bb(3) = Val(fboost.TBR3.Text) * 255 / 5
+            bb(3) = Val(Replace(fboost.TBR3.Text, ",", ".")) * 255 / 5
             bf(3) = Val(fboost.TBRF3.Text)
-            bb(4) = Val(fboost.TBR4.Text) * 255 / 5
+            bb(4) = Val(Replace(fboost.TBR4.Text, ",", ".")) * 255 / 5
             bf(4) = Val(fboost.TBRF4.Text)
-            bb(5) = Val(fboost.TBR5.Text) * 255 / 5
+            bb(5) = Val(Replace(fboost.TBR5.Text, ",", ".")) * 255 / 5
             bf(5) = Val(fboost.TBRF5.Text)
             ' Each breakpoint must be above the previous one, so a lower entry is raised to the
             ' previous value plus one.

@@ -39,6 +39,12 @@ Public Class CalibrationTests
             rig.Click("butTabort", dialog)
             Assert.False(dialog.Visible)
             Assert.Equal("", rig.Take())
+
+            ' With a decimal comma the volts show as "0,20" and so on: OK sends back what was shown.
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+            rig.Click("ButTPSMan")
+            rig.Click("ButTExit", dialog)
+            Assert.Equal(rig.Cmd("vL", 0, 10, 61, 112, 163, 214, "V"), rig.Take())
         End Using
     End Sub
 

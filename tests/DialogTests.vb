@@ -49,6 +49,16 @@ Public Class DialogTests
             Assert.Equal(rig.Cmd("L", 12, 20, 45, 60, 80, 100, "L", 13, 100, 110, 80, 100, 100, "L", 9, 128, 59, 25, 100, 100, "V"), rig.Take())
 
             AbortSendsNothing(rig, "ButRPMFact", dialog)
+
+            ' With a decimal comma the boxes show "100,5", "2,51", "2,5", "100,5" and "6.000": OK
+            ' sends back what was read.
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+            rig.Blocks(13) = {101, 120, 80, 100, 100}
+            rig.Blocks(9) = {128, 59, 25, 101, 100}
+            rig.Click("ButRPMFact")
+            rig.Take()
+            rig.Click("ButRpmExit", dialog)
+            Assert.Equal(rig.Cmd("L", 12, 20, 40, 60, 80, 100, "L", 13, 101, 120, 80, 100, 100, "L", 9, 128, 59, 25, 101, 100, "V"), rig.Take())
         End Using
     End Sub
 
@@ -130,6 +140,14 @@ Public Class DialogTests
             rig.Take()
             rig.Click("ButCO2", dialog)
             Assert.Equal(blocks.Replace(rig.Cmd(10, 30, 200), rig.Cmd(10, 27, 190)), rig.Take())
+
+            ' With a decimal comma a half duty shows as "37,5", and OK sends it back as 75.
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+            rig.Blocks(16) = {75, 100, 100, 120, 200}
+            rig.Click("ButO2F")
+            rig.Take()
+            rig.Click("ButCO2", dialog)
+            Assert.Contains(rig.Cmd("L", 16, 75, 100, 100, 120, 200), rig.Take())
         End Using
     End Sub
 
@@ -188,6 +206,14 @@ Public Class DialogTests
             Assert.Equal(rig.Cmd("L", 14, 51, 102, 153, 204, 255, "L", 15, 100, 115, 120, 130, 140, "V"), rig.Take())
 
             AbortSendsNothing(rig, "ButBoostFact", dialog)
+
+            ' With a decimal comma 64 shows as "1,25", and OK sends it back as 64.
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+            rig.Blocks(14)(0) = 64
+            rig.Click("ButBoostFact")
+            rig.Take()
+            rig.Click("ButRpmExit", dialog)
+            Assert.StartsWith(rig.Cmd("L", 14, 64, 102, 153, 204, 255), rig.Take())
         End Using
     End Sub
 

@@ -27,6 +27,8 @@ Public Class Rig
     Private taken As Integer
     Private WithEvents dialogTimer As New Timer With {.Interval = 50}
     Private ReadOnly shownAt As New Dictionary(Of Form, Date)
+    ''' <summary>A test may switch the culture, as a user's system has it; Dispose puts it back.</summary>
+    Private ReadOnly culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
 
     ''' <summary>Running: the program has started on its saved port and settled.</summary>
     Public Sub New(Optional running As Boolean = False)
@@ -206,6 +208,7 @@ Public Class Rig
         socat.WaitForExit()
         fromProgram.Dispose()
         toProgram.Dispose()
+        Threading.Thread.CurrentThread.CurrentCulture = culture
         Environment.CurrentDirectory = IO.Path.GetTempPath()
         IO.Directory.Delete(Folder, True)
     End Sub
