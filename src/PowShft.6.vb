@@ -16,16 +16,17 @@ Partial Public Class PowShft
             bf(4) = Val(fboost.TBRF4.Text)
             bb(5) = Val(Replace(fboost.TBR5.Text, ",", ".")) * 255 / 5
             bf(5) = Val(fboost.TBRF5.Text)
-            ' Each breakpoint must be above the previous one, so a lower entry is raised to the
-            ' previous value plus one.
+            ' Each breakpoint must be above the previous one, so a lower or equal entry is raised
+            ' to the previous value plus one.
             For i = 2 To 5
-                If bb(i) < bb(i - 1) Then
+                If bb(i) <= bb(i - 1) Then
                     bb(i) = bb(i - 1) + 1
                 End If
             Next
             For i = 1 To 5
-                ' A negative factor falls back to 100, and anything over 255 is capped at 255 so
-                ' it fits in one byte.
+                ' A breakpoint over 5 V, or one raised past it, is capped at 255 so it fits in one
+                ' byte. A negative factor falls back to 100, and anything over 255 is capped at 255.
+                If bb(i) > 255 Then bb(i) = 255
                 If bf(i) < 0 Then
                     bf(i) = 100
                 End If

@@ -223,12 +223,14 @@ Public Class DialogTests
             rig.Click("ButBoostFact")
             Dim dialog = rig.Dialog(Of Fboost)()
             Type(rig, dialog, "TBR3", "1.50")
+            ' Over 5 V, and raised past it, is capped at one byte.
+            Type(rig, dialog, "TBR4", "6.00")
             Type(rig, dialog, "TBR5", "1.00")
             Type(rig, dialog, "TBRF4", "-5")
             Type(rig, dialog, "TBRF5", "300")
             rig.Take()
             rig.Click("ButRpmExit", dialog)
-            Assert.Equal(rig.Cmd("L", 14, 51, 102, 103, 204, 205, "L", 15, 100, 110, 120, 100, 255, "V"), rig.Take())
+            Assert.Equal(rig.Cmd("L", 14, 51, 102, 103, 255, 255, "L", 15, 100, 110, 120, 100, 255, "V"), rig.Take())
         End Using
     End Sub
 End Class
