@@ -50,6 +50,8 @@ Partial Public Class PowShft
         b(0) = Asc("L")
         b(1) = 0
         For i = 1 To 5
+            ' A breakpoint over 5 V is capped at 255, so it fits in one byte.
+            If tb(0, i) > 255 Then tb(0, i) = 255
             b(i + 1) = tb(0, i)
             ' Equal end points would divide by zero, so the percent labels keep their old text.
             ' Ends 20 and 220 put a point of 120 at 50%.

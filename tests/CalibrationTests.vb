@@ -41,10 +41,12 @@ Public Class CalibrationTests
             Assert.Equal("", rig.Take())
 
             ' With a decimal comma the volts show as "0,20" and so on: OK sends back what was shown.
+            ' A breakpoint over 5 V is capped at one byte.
             Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
             rig.Click("ButTPSMan")
+            rig.Ctl(Of TextBox)("TBR5", dialog).Text = "5,10"
             rig.Click("ButTExit", dialog)
-            Assert.Equal(rig.Cmd("vL", 0, 10, 61, 112, 163, 214, "V"), rig.Take())
+            Assert.Equal(rig.Cmd("vL", 0, 10, 61, 112, 163, 255, "V"), rig.Take())
         End Using
     End Sub
 
