@@ -59,7 +59,7 @@ Partial Class FO2
         Me.Label2 = New System.Windows.Forms.Label()
         Me.ButAO2 = New System.Windows.Forms.Button()
         Me.ButCO2 = New System.Windows.Forms.Button()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.ButAbort = New System.Windows.Forms.Button()
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.O2DC1 = New System.Windows.Forms.TextBox()
         Me.O2DC2 = New System.Windows.Forms.TextBox()
@@ -437,15 +437,15 @@ Partial Class FO2
         Me.ToolTip1.SetToolTip(Me.ButCO2, "SAVE to Strecher, and exit. ")
         Me.ButCO2.UseVisualStyleBackColor = true
         '
-        'Button1
+        'ButAbort
         '
-        Me.Button1.Location = New System.Drawing.Point(355, 246)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(44, 23)
-        Me.Button1.TabIndex = 40
-        Me.Button1.Text = "Abort"
-        Me.ToolTip1.SetToolTip(Me.Button1, "Exit WITHOUT saving.")
-        Me.Button1.UseVisualStyleBackColor = true
+        Me.ButAbort.Location = New System.Drawing.Point(355, 246)
+        Me.ButAbort.Name = "ButAbort"
+        Me.ButAbort.Size = New System.Drawing.Size(44, 23)
+        Me.ButAbort.TabIndex = 40
+        Me.ButAbort.Text = "Abort"
+        Me.ToolTip1.SetToolTip(Me.ButAbort, "Exit WITHOUT saving.")
+        Me.ButAbort.UseVisualStyleBackColor = true
         '
         'O2DC1
         '
@@ -590,7 +590,7 @@ Partial Class FO2
         Me.ClientSize = New System.Drawing.Size(411, 330)
         Me.ControlBox = false
         Me.Controls.Add(Me.Panel4)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.ButAbort)
         Me.Controls.Add(Me.Panel3)
         Me.Controls.Add(Me.Panel2)
         Me.Controls.Add(Me.Panel1)
@@ -644,7 +644,7 @@ End Sub
     Friend WithEvents ButAO2 As System.Windows.Forms.Button
     Friend WithEvents ButCO2 As System.Windows.Forms.Button
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents ButAbort As System.Windows.Forms.Button
     Friend WithEvents O2DC1 As System.Windows.Forms.TextBox
     Friend WithEvents O2DC2 As System.Windows.Forms.TextBox
     Friend WithEvents O2DC4 As System.Windows.Forms.TextBox

@@ -20,7 +20,7 @@ Event abortFO2()
         RaiseEvent closefo2()
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButAbort.Click
         RaiseEvent abortFO2()
     End Sub
 

@@ -25,7 +25,7 @@ Partial Class Fboost
         Dim ChartArea1 As System.Windows.Forms.DataVisualization.Charting.ChartArea = New System.Windows.Forms.DataVisualization.Charting.ChartArea()
         Dim Legend1 As System.Windows.Forms.DataVisualization.Charting.Legend = New System.Windows.Forms.DataVisualization.Charting.Legend()
         Dim Series1 As System.Windows.Forms.DataVisualization.Charting.Series = New System.Windows.Forms.DataVisualization.Charting.Series()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.ButAbort = New System.Windows.Forms.Button()
         Me.ButRpmExit = New System.Windows.Forms.Button()
         Me.ButAutoRPM = New System.Windows.Forms.Button()
         Me.Label3 = New System.Windows.Forms.Label()
@@ -45,14 +45,14 @@ Partial Class Fboost
         CType(Me.Chart1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
-        'Button1
+        'ButAbort
         '
-        Me.Button1.Location = New System.Drawing.Point(440, 208)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(40, 22)
-        Me.Button1.TabIndex = 33
-        Me.Button1.Text = "Abort"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.ButAbort.Location = New System.Drawing.Point(440, 208)
+        Me.ButAbort.Name = "ButAbort"
+        Me.ButAbort.Size = New System.Drawing.Size(40, 22)
+        Me.ButAbort.TabIndex = 33
+        Me.ButAbort.Text = "Abort"
+        Me.ButAbort.UseVisualStyleBackColor = True
         '
         'ButRpmExit
         '
@@ -190,7 +190,7 @@ Partial Class Fboost
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(542, 237)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.ButAbort)
         Me.Controls.Add(Me.ButRpmExit)
         Me.Controls.Add(Me.ButAutoRPM)
         Me.Controls.Add(Me.Label3)
@@ -214,7 +214,7 @@ Partial Class Fboost
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents ButAbort As System.Windows.Forms.Button
     Friend WithEvents ButRpmExit As System.Windows.Forms.Button
     Friend WithEvents ButAutoRPM As System.Windows.Forms.Button
     Friend WithEvents Label3 As System.Windows.Forms.Label

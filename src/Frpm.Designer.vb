@@ -42,7 +42,7 @@ Partial Class Frpm
         Me.Label3 = New System.Windows.Forms.Label()
         Me.ButAutoRPM = New System.Windows.Forms.Button()
         Me.ButRpmExit = New System.Windows.Forms.Button()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.ButAbort = New System.Windows.Forms.Button()
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.TBV5 = New System.Windows.Forms.TextBox()
         Me.TBV4 = New System.Windows.Forms.TextBox()
@@ -195,15 +195,15 @@ Partial Class Frpm
         Me.ToolTip1.SetToolTip(Me.ButRpmExit, "SAVES and exits.")
         Me.ButRpmExit.UseVisualStyleBackColor = True
         '
-        'Button1
+        'ButAbort
         '
-        Me.Button1.Location = New System.Drawing.Point(444, 211)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(40, 22)
-        Me.Button1.TabIndex = 16
-        Me.Button1.Text = "Abort"
-        Me.ToolTip1.SetToolTip(Me.Button1, "Exists WITHOUT saving data to Strecher.")
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.ButAbort.Location = New System.Drawing.Point(444, 211)
+        Me.ButAbort.Name = "ButAbort"
+        Me.ButAbort.Size = New System.Drawing.Size(40, 22)
+        Me.ButAbort.TabIndex = 16
+        Me.ButAbort.Text = "Abort"
+        Me.ToolTip1.SetToolTip(Me.ButAbort, "Exists WITHOUT saving data to Strecher.")
+        Me.ButAbort.UseVisualStyleBackColor = True
         '
         'TBV5
         '
@@ -352,7 +352,7 @@ Partial Class Frpm
         Me.Controls.Add(Me.TBV2)
         Me.Controls.Add(Me.TBv1)
         Me.Controls.Add(Me.Label4)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.ButAbort)
         Me.Controls.Add(Me.ButRpmExit)
         Me.Controls.Add(Me.ButAutoRPM)
         Me.Controls.Add(Me.Label3)
@@ -393,7 +393,7 @@ Partial Class Frpm
     Friend WithEvents ButAutoRPM As System.Windows.Forms.Button
     Friend WithEvents ButRpmExit As System.Windows.Forms.Button
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents ButAbort As System.Windows.Forms.Button
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents TBV5 As System.Windows.Forms.TextBox
     Friend WithEvents TBV4 As System.Windows.Forms.TextBox

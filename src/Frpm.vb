@@ -22,7 +22,7 @@ Public Class Frpm
         RaiseEvent closefrpm()
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButAbort.Click
         RaiseEvent abortFRPM()
     End Sub
 

@@ -102,7 +102,7 @@ Partial Public Class PowShft
         AutoRev = True
     End Sub
 
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButOvrev.Click
         If revon = True Then
 
             COMport.Write("x")

@@ -3,7 +3,7 @@ Partial Class PowShft
 
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents ComBox As System.Windows.Forms.TextBox
-    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Ltime As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Sbox As System.Windows.Forms.TextBox
     Friend WithEvents Verbose As System.Windows.Forms.Button
@@ -68,7 +68,7 @@ Partial Class PowShft
     Friend WithEvents Label21 As System.Windows.Forms.Label
     Friend WithEvents Label22 As System.Windows.Forms.Label
     Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
-    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents ButO2Scope As System.Windows.Forms.Button
     Friend WithEvents ButScope As System.Windows.Forms.Button
     Friend WithEvents LDelphi As System.Windows.Forms.Label
     Friend WithEvents ButDelphi As System.Windows.Forms.Button
@@ -78,7 +78,7 @@ Partial Class PowShft
     Friend WithEvents Panel3 As System.Windows.Forms.Panel
     Friend WithEvents ButRpmF As System.Windows.Forms.Button
     Friend WithEvents ButSave As System.Windows.Forms.Button
-    Friend WithEvents Button7 As System.Windows.Forms.Button
+    Friend WithEvents ButLoad As System.Windows.Forms.Button
     Friend WithEvents Label24 As System.Windows.Forms.Label
     Friend WithEvents Lrpm As System.Windows.Forms.Label
     Friend WithEvents LS5 As System.Windows.Forms.Label
@@ -97,7 +97,7 @@ Partial Class PowShft
     Friend WithEvents Lboost As Label
     Friend WithEvents CBLog As System.Windows.Forms.CheckBox
     Friend WithEvents LOR As System.Windows.Forms.Label
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents ButOvrev As System.Windows.Forms.Button
     Friend WithEvents LMAC As System.Windows.Forms.Label
     Friend WithEvents bac As System.Windows.Forms.Button
     Friend WithEvents PBT5 As System.Windows.Forms.PictureBox

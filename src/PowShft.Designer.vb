@@ -10,7 +10,7 @@ Partial Class PowShft
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(PowShft))
         Me.Label1 = New System.Windows.Forms.Label()
         Me.ComBox = New System.Windows.Forms.TextBox()
-        Me.Label2 = New System.Windows.Forms.Label()
+        Me.Ltime = New System.Windows.Forms.Label()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.Sbox = New System.Windows.Forms.TextBox()
         Me.Verbose = New System.Windows.Forms.Button()
@@ -77,7 +77,7 @@ Partial Class PowShft
         Me.ButEnable = New System.Windows.Forms.Button()
         Me.ButRPM = New System.Windows.Forms.Button()
         Me.ButBoost = New System.Windows.Forms.Button()
-        Me.Button3 = New System.Windows.Forms.Button()
+        Me.ButO2Scope = New System.Windows.Forms.Button()
         Me.ButScope = New System.Windows.Forms.Button()
         Me.ButDelphi = New System.Windows.Forms.Button()
         Me.ButRPMFact = New System.Windows.Forms.Button()
@@ -86,9 +86,9 @@ Partial Class PowShft
         Me.ButO2F = New System.Windows.Forms.Button()
         Me.ButRpmF = New System.Windows.Forms.Button()
         Me.ButSave = New System.Windows.Forms.Button()
-        Me.Button7 = New System.Windows.Forms.Button()
+        Me.ButLoad = New System.Windows.Forms.Button()
         Me.CBLog = New System.Windows.Forms.CheckBox()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.ButOvrev = New System.Windows.Forms.Button()
         Me.bac = New System.Windows.Forms.Button()
         Me.PictureBox2 = New System.Windows.Forms.PictureBox()
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
@@ -153,14 +153,14 @@ Partial Class PowShft
         Me.ComBox.Size = New System.Drawing.Size(475, 196)
         Me.ComBox.TabIndex = 2
         '
-        'Label2
+        'Ltime
         '
-        Me.Label2.AutoSize = True
-        Me.Label2.Location = New System.Drawing.Point(483, 414)
-        Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(39, 13)
-        Me.Label2.TabIndex = 3
-        Me.Label2.Text = "Label2"
+        Me.Ltime.AutoSize = True
+        Me.Ltime.Location = New System.Drawing.Point(483, 414)
+        Me.Ltime.Name = "Ltime"
+        Me.Ltime.Size = New System.Drawing.Size(39, 13)
+        Me.Ltime.TabIndex = 3
+        Me.Ltime.Text = "Ltime"
         '
         'Label3
         '
@@ -824,15 +824,15 @@ Partial Class PowShft
         Me.ToolTip1.SetToolTip(Me.ButBoost, "Turns Boost Compensation ON/OFF")
         Me.ButBoost.UseVisualStyleBackColor = True
         '
-        'Button3
+        'ButO2Scope
         '
-        Me.Button3.Location = New System.Drawing.Point(501, 442)
-        Me.Button3.Name = "Button3"
-        Me.Button3.Size = New System.Drawing.Size(69, 23)
-        Me.Button3.TabIndex = 68
-        Me.Button3.Text = "O2 Graph"
-        Me.ToolTip1.SetToolTip(Me.Button3, "Display Actual O2 vs TPS." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Used to determine O2 Cutoff TPS.")
-        Me.Button3.UseVisualStyleBackColor = True
+        Me.ButO2Scope.Location = New System.Drawing.Point(501, 442)
+        Me.ButO2Scope.Name = "ButO2Scope"
+        Me.ButO2Scope.Size = New System.Drawing.Size(69, 23)
+        Me.ButO2Scope.TabIndex = 68
+        Me.ButO2Scope.Text = "O2 Graph"
+        Me.ToolTip1.SetToolTip(Me.ButO2Scope, "Display Actual O2 vs TPS." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Used to determine O2 Cutoff TPS.")
+        Me.ButO2Scope.UseVisualStyleBackColor = True
         '
         'ButScope
         '
@@ -921,15 +921,15 @@ Partial Class PowShft
         Me.ToolTip1.SetToolTip(Me.ButSave, "Save Shifter Configuration to a file")
         Me.ButSave.UseVisualStyleBackColor = True
         '
-        'Button7
+        'ButLoad
         '
-        Me.Button7.Location = New System.Drawing.Point(517, 373)
-        Me.Button7.Name = "Button7"
-        Me.Button7.Size = New System.Drawing.Size(51, 23)
-        Me.Button7.TabIndex = 82
-        Me.Button7.Text = "LOAD"
-        Me.ToolTip1.SetToolTip(Me.Button7, "Loads a Configuration from a file")
-        Me.Button7.UseVisualStyleBackColor = True
+        Me.ButLoad.Location = New System.Drawing.Point(517, 373)
+        Me.ButLoad.Name = "ButLoad"
+        Me.ButLoad.Size = New System.Drawing.Size(51, 23)
+        Me.ButLoad.TabIndex = 82
+        Me.ButLoad.Text = "LOAD"
+        Me.ToolTip1.SetToolTip(Me.ButLoad, "Loads a Configuration from a file")
+        Me.ButLoad.UseVisualStyleBackColor = True
         '
         'CBLog
         '
@@ -942,16 +942,16 @@ Partial Class PowShft
         Me.ToolTip1.SetToolTip(Me.CBLog, "Logs Strecher Data to a file" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & " for Analysis/Tuning.")
         Me.CBLog.UseVisualStyleBackColor = True
         '
-        'Button1
+        'ButOvrev
         '
-        Me.Button1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button1.Location = New System.Drawing.Point(6, 161)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(59, 23)
-        Me.Button1.TabIndex = 89
-        Me.Button1.Text = "OVREV"
-        Me.ToolTip1.SetToolTip(Me.Button1, "Over Rev: Turns Fuel Cut Bypass ON/OFF" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10))
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.ButOvrev.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ButOvrev.Location = New System.Drawing.Point(6, 161)
+        Me.ButOvrev.Name = "ButOvrev"
+        Me.ButOvrev.Size = New System.Drawing.Size(59, 23)
+        Me.ButOvrev.TabIndex = 89
+        Me.ButOvrev.Text = "OVREV"
+        Me.ToolTip1.SetToolTip(Me.ButOvrev, "Over Rev: Turns Fuel Cut Bypass ON/OFF" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10))
+        Me.ButOvrev.UseVisualStyleBackColor = True
         '
         'bac
         '
@@ -1248,12 +1248,12 @@ Partial Class PowShft
         Me.Controls.Add(Me.LMAC)
         Me.Controls.Add(Me.bac)
         Me.Controls.Add(Me.LOR)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.ButOvrev)
         Me.Controls.Add(Me.CBLog)
         Me.Controls.Add(Me.Lboost)
         Me.Controls.Add(Me.Lrpm)
         Me.Controls.Add(Me.Label24)
-        Me.Controls.Add(Me.Button7)
+        Me.Controls.Add(Me.ButLoad)
         Me.Controls.Add(Me.ButSave)
         Me.Controls.Add(Me.ButRpmF)
         Me.Controls.Add(Me.ButO2F)
@@ -1262,7 +1262,7 @@ Partial Class PowShft
         Me.Controls.Add(Me.LDelphi)
         Me.Controls.Add(Me.ButDelphi)
         Me.Controls.Add(Me.ButScope)
-        Me.Controls.Add(Me.Button3)
+        Me.Controls.Add(Me.ButO2Scope)
         Me.Controls.Add(Me.Label18)
         Me.Controls.Add(Me.Label19)
         Me.Controls.Add(Me.Label20)
@@ -1307,7 +1307,7 @@ Partial Class PowShft
         Me.Controls.Add(Me.Verbose)
         Me.Controls.Add(Me.Sbox)
         Me.Controls.Add(Me.Label3)
-        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.Ltime)
         Me.Controls.Add(Me.ComBox)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.Panel3)

@@ -4,7 +4,7 @@ Partial Public Class PowShft
     Private Sub main()
         ''''''''''time is almost final for next revision sub.
         time = Int(864000 * (Now.ToOADate - tstart)) / 10.0
-        Label2.Text = time.ToString("n1")
+        Ltime.Text = time.ToString("n1")
 
         ' Keeps the previous reading before this frame overwrites tps.
         tpso = tps

@@ -151,7 +151,7 @@ Partial Public Class PowShft
     End Sub
 
 
-    Private Sub Button3_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+    Private Sub Button3_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButO2Scope.Click
         If O2Scope.Visible Then
             O2Scope.Hide()
             O2Scope.ChO2.Series(0).Points.Clear()

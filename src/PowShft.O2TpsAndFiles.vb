@@ -275,7 +275,7 @@ Partial Public Class PowShft
         If map = 3 Then COMport.Write("M")
         Thread.Sleep(50)
         ' File layout: a revision line, a description line, a column header, then rows 0, 1–3 and
-        ' 9–17, each as "index,v1,...,v5". Button7 reads these back in exactly this order.
+        ' 9–17, each as "index,v1,...,v5". ButLoad reads these back in exactly this order.
         Using sw As New System.IO.StreamWriter(filesav) ' overwrite
             sw.WriteLine("Focus Power Strecher Rev," & Str(calrev))
             sw.WriteLine(stemp)
@@ -356,7 +356,7 @@ Partial Public Class PowShft
         If verb = True Then COMport.Write("V")
     End Sub
 
-    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
+    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButLoad.Click
         Dim progload As OpenFileDialog = New OpenFileDialog
         With progload
             .FileName = filesav

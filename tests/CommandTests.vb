@@ -60,7 +60,7 @@ Public Class CommandTests
     <Fact>
     Public Sub ModeButtons_SendTheirCommandsByTheReportedState()
         Using rig As New Rig(running:=True)
-            Dim buttons = {"ButRPM", "ButBoost", "Button1", "ButEnable", "ButDelphi", "BBut", "ButRpmF"}
+            Dim buttons = {"ButRPM", "ButBoost", "ButOvrev", "ButEnable", "ButDelphi", "BBut", "ButRpmF"}
             For Each name In {"ButO2", "ButO2", "ButO2"}.Concat(buttons)
                 rig.Click(name)
             Next

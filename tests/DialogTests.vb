@@ -15,7 +15,7 @@ Public Class DialogTests
     Private Shared Sub AbortSendsNothing(rig As Rig, open As String, dialog As Form)
         rig.Click(open)
         rig.Take()
-        rig.Click("Button1", dialog)
+        rig.Click("ButAbort", dialog)
         Assert.False(dialog.Visible)
         Assert.Equal("V", rig.Take())
     End Sub

@@ -22,7 +22,7 @@ Public Class FileTests
                 Rows.Select(Function(n) n & "," & String.Join(",", Enumerable.Range(n, 5)))))
             rig.Settings(auto:=True, saveFile:=file)
             rig.Start()
-            rig.Click("Button7")
+            rig.Click("ButLoad")
             Dim blocks = Rows.Select(Function(n) rig.Cmd("L", n, n, n + 1, n + 2, n + 3, n + 4) & If(n >= 1 AndAlso n <= 3, "M", ""))
             Assert.Equal("v" & String.Concat(blocks) & rig.Cmd("VvD", 0, "D", 1, "V"), rig.Take())
         End Using

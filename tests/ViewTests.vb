@@ -18,7 +18,7 @@ Public Class ViewTests
     <Fact>
     Public Sub O2Graph_PlotsO2AgainstTpsWithEnvelopes_AndTheButtonHidesAndClears()
         Using rig As New Rig(running:=True)
-            rig.Click("Button3")
+            rig.Click("ButO2Scope")
             Dim graph = rig.Dialog(Of O2Scope)()
             For i = 1 To 10
                 rig.Frame(tps:=51, o2:=If(i Mod 2 = 0, 26, 41))
@@ -28,7 +28,7 @@ Public Class ViewTests
             Assert.Equal(New PointF(1, 0.8), chart.Series(0).Points(0))
             Assert.Equal(0.83, chart.Series(1).Points(50).Y, 2)
             Assert.Equal(0.47, chart.Series(2).Points(50).Y, 2)
-            rig.Click("Button3")
+            rig.Click("ButO2Scope")
             Assert.False(graph.Visible)
             Assert.Equal({0, 0, 0}, chart.Series.Select(Function(s) s.Points.Count))
         End Using
