@@ -16,11 +16,11 @@ Event abortFO2()
 
     End Sub
 
-    Private Sub ButCO2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButCO2.Click
+    Private Sub ButCO2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButCO2.Click
         RaiseEvent closefo2()
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButAbort.Click
+    Private Sub ButAbort_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButAbort.Click
         RaiseEvent abortFO2()
     End Sub
 

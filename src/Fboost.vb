@@ -9,7 +9,7 @@ Public Class Fboost
         RaiseEvent closefb()
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles ButAbort.Click
+    Private Sub ButAbort_Click(sender As Object, e As EventArgs) Handles ButAbort.Click
         RaiseEvent abortFb()
     End Sub
 

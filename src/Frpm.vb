@@ -22,14 +22,11 @@ Public Class Frpm
         RaiseEvent closefrpm()
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButAbort.Click
+    Private Sub ButAbort_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButAbort.Click
         RaiseEvent abortFRPM()
     End Sub
 
-    ''' <summary>
-    ''' Despite its name, this handles ButAutoRev.
-    ''' </summary>
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButAutoRev.Click
+    Private Sub ButAutoRev_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButAutoRev.Click
         RaiseEvent autoRev()
     End Sub
 End Class

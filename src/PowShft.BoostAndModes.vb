@@ -1,7 +1,7 @@
 Partial Public Class PowShft
     Inherits System.Windows.Forms.Form
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButBoostFact.Click
+    Private Sub ButBoostFact_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButBoostFact.Click
         If fboost.Visible Then
             fboost.Hide()
             ' The text box holds volts from 0 to 5, stored as a byte count. For example, 2.5 V (or
@@ -98,11 +98,11 @@ Partial Public Class PowShft
 
         End If
     End Sub
-    Private Sub Z11() Handles frpm.autoRev
+    Private Sub Frpm_AutoRev() Handles frpm.autoRev
         AutoRev = True
     End Sub
 
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButOvrev.Click
+    Private Sub ButOvrev_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButOvrev.Click
         If revon = True Then
 
             COMport.Write("x")
@@ -111,7 +111,7 @@ Partial Public Class PowShft
         End If
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bac.Click
+    Private Sub Bac_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bac.Click
         If autocal Then
             autocal = False
             bac.Text = "Master Autocal"

@@ -597,7 +597,7 @@ Partial Public Class PowShft
         End If
     End Sub
 
-    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Buttend.Click
+    Private Sub Buttend_Click(sender As System.Object, e As System.EventArgs) Handles Buttend.Click
         calfile = "C:\Zentrix\SCom.CSV"
         autoport = False
         If CBautoPort.Checked Then autoport = True

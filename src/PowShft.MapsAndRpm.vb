@@ -66,7 +66,7 @@ Partial Public Class PowShft
     End Sub
    
    
-    Private Sub ButTPSCal_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButTPSCal.Click
+    Private Sub ButTPSCal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButTPSCal.Click
         ' The min and max start at the opposite extremes, so the first sensor sample replaces
         ' both.
         actime = time
@@ -75,7 +75,7 @@ Partial Public Class PowShft
     End Sub
    
 
-    Private Sub ButMapup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButMapUp.Click
+    Private Sub ButMapUp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButMapUp.Click
         COMport.Write("M")
     End Sub
 
@@ -151,7 +151,7 @@ Partial Public Class PowShft
     End Sub
 
 
-    Private Sub Button3_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButO2Scope.Click
+    Private Sub ButO2Scope_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButO2Scope.Click
         If O2Scope.Visible Then
             O2Scope.Hide()
             O2Scope.ChO2.Series(0).Points.Clear()
@@ -169,7 +169,7 @@ Partial Public Class PowShft
         End If
     End Sub
 
-    Private Sub butrelo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButRelo.Click
+    Private Sub ButRelo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButRelo.Click
         If verb Then COMport.Write("v")
         Threading.Thread.Sleep(250)
         COMport.DiscardInBuffer()
@@ -216,14 +216,14 @@ Partial Public Class PowShft
     ''' Closing the form goes through the button so the visible branch reads the boxes and writes
     ''' them to the controller.
     ''' </summary>
-    Private Sub Z1() Handles frpm.closefrpm
+    Private Sub Frpm_CloseFrpm() Handles frpm.closefrpm
         ButRPMFact.PerformClick()
     End Sub
 
     ''' <summary>
     ''' Abort hides the form without writing anything and restarts the stream.
     ''' </summary>
-    Private Sub Z6() Handles frpm.abortFRPM
+    Private Sub Frpm_AbortFrpm() Handles frpm.abortFRPM
         If frpm.Visible Then
             frpm.Hide()
             COMport.Write("V")
@@ -231,7 +231,7 @@ Partial Public Class PowShft
         End If
     End Sub
 
-    Private Sub Z2() Handles frpm.autorpm
+    Private Sub Frpm_AutoRpm() Handles frpm.autorpm
         ' These presets are bins of 2000 to 10000 rpm with every factor at 100.0. A reload follows
         ' so the throttle points and map values are fresh.
         rb(1) = 20
@@ -443,11 +443,11 @@ Partial Public Class PowShft
         End If
     End Sub
 
-    Private Sub Z3() Handles Fo2.closefo2
+    Private Sub Fo2_CloseFo2() Handles Fo2.closefo2
         ButO2F.PerformClick()
     End Sub
 
-    Private Sub Z5() Handles Fo2.abortFO2
+    Private Sub Fo2_AbortFo2() Handles Fo2.abortFO2
         If Fo2.Visible Then
             Fo2.Hide()
             COMport.Write("V")
@@ -455,7 +455,7 @@ Partial Public Class PowShft
         End If
     End Sub
 
-    Private Sub Z4() Handles Fo2.auto2
+    Private Sub Fo2_Auto2() Handles Fo2.auto2
         ' The idle threshold is the closed-throttle point + 7 counts. The other threshold sits at
         ' 85% of the closed-to-open span and is rounded to an Integer.
         tpsi = tb(0, 1) + 7

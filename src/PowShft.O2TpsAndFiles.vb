@@ -3,7 +3,7 @@ Imports System.Threading
 Partial Public Class PowShft
     Inherits System.Windows.Forms.Form
 
-    Private Sub Button6_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButO2F.Click
+    Private Sub ButO2F_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButO2F.Click
         Dim comError As Boolean = False
         If Fo2.Visible Then
             Fo2.Hide()
@@ -261,7 +261,7 @@ Partial Public Class PowShft
     End Sub
 
 
-    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButSave.Click
+    Private Sub ButSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButSave.Click
 
 
         stemp = InputBox("Saving Power Strecher Data to file:", "Enter Filename", filesav)
@@ -356,7 +356,7 @@ Partial Public Class PowShft
         If verb = True Then COMport.Write("V")
     End Sub
 
-    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButLoad.Click
+    Private Sub ButLoad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButLoad.Click
         Dim progload As OpenFileDialog = New OpenFileDialog
         With progload
             .FileName = filesav
