@@ -39,14 +39,14 @@ Partial Public Class PowShft
             b(0) = &H4C
             b(1) = &HE
             For i = 1 To 5
-                b(1 + i) = CByte(bb(i) And &HFF)
+                b(1 + i) = bb(i) And &HFF
             Next
             COMport.Write(b, 0, 7)
             System.Threading.Thread.Sleep(10)
             b(0) = &H4C
             b(1) = &HF
             For i = 1 To 5
-                b(1 + i) = CByte(bf(i) And &HFF)
+                b(1 + i) = bf(i) And &HFF
             Next
             COMport.Write(b, 0, 7)
             System.Threading.Thread.Sleep(50)

@@ -48,7 +48,7 @@ Partial Public Class PowShft
                 tps = readata(4)
                 pw = readata(5) * 256 + readata(6)
                 strech = readata(7)
-                O2 = (readata(8))
+                O2 = readata(8)
                 o2Stat = readata(9)
                 Vbat = readata(10)
                 maps = readata(11)
@@ -66,10 +66,10 @@ Partial Public Class PowShft
 
             ' (x And bit)/bit yields 0 or 1. In o2Stat, bit 32 is O2H, bit 16 is O2O, bit 8 is
             ' O2N, bit 128 is o2s and bit 1 is delphi.
-            O2H = (((o2Stat And 32) / 32))
-            O2O = (((o2Stat And 16) / 16))
-            O2N = (((o2Stat And 8) / 8))
-            o2s = (((o2Stat And 128) / 128))
+            O2H = (o2Stat And 32) / 32
+            O2O = (o2Stat And 16) / 16
+            O2N = (o2Stat And 8) / 8
+            o2s = (o2Stat And 128) / 128
             If O2H = 0 Then
                 O2on = False
             Else
@@ -93,7 +93,7 @@ Partial Public Class PowShft
             Else
                 rpmon = False
             End If
-            rpmf = (((maps And 24) / 8))
+            rpmf = (maps And 24) / 8
             If (maps And 32) <> 0 Then
                 shifton = True
             Else
@@ -196,7 +196,7 @@ Partial Public Class PowShft
             Lo22.Text = O22
 
             Lmap.Text = map
-            Lboost.Text = ((CInt(boost * 5) / 255)).ToString("N2")
+            Lboost.Text = (boost * 5 / 255).ToString("N2")
 
 
             ''''''''''''''''''''''''''''''''''''''''''''''''''
@@ -389,7 +389,7 @@ Partial Public Class PowShft
                     WriteLine(2, "Time", "Speed", "TPS", "PW", "Strech", "O2-1", "O2-2", "O2 Syn", "Boost", "Vbatt", "O2Stat", "MapStat")
                     log = True
                 Else
-                    WriteLine(2, time, Speed, (CInt(tps * 5) / 255).ToString("N2"), pw, (50 + 0.5 * strech).ToString("N2"), O2, O22, o2s, (CInt(boost * 5) / 255).ToString("N2"), (Vbat / 13.8).ToString("n1"), o2Stat, maps)
+                    WriteLine(2, time, Speed, (tps * 5 / 255).ToString("N2"), pw, (50 + 0.5 * strech).ToString("N2"), O2, O22, o2s, (boost * 5 / 255).ToString("N2"), (Vbat / 13.8).ToString("n1"), o2Stat, maps)
                 End If
             Else
                 If log Then
@@ -457,7 +457,7 @@ Partial Public Class PowShft
             ''''''''''''''''''''''''''''''''''''''''''''''''''
             '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
             If O2Scope.Visible Then
-                O2Scope.ChO2.Series(0).Points.AddXY((CInt(tps * 5) / 255), O2)
+                O2Scope.ChO2.Series(0).Points.AddXY(tps * 5 / 255, O2)
                 ' The envelopes are indexed by raw tps 0..255 and redrawn every 10 frames. Index 0
                 ' is never drawn.
                 If O2 > O2max(tps) Then O2max(tps) = O2
@@ -468,8 +468,8 @@ Partial Public Class PowShft
                     O2Scope.ChO2.Series(1).Points.Clear()
                     O2Scope.ChO2.Series(2).Points.Clear()
                     For i = 1 To 255
-                        O2Scope.ChO2.Series(1).Points.AddXY((CInt(i * 5)) / 255, O2max(i) + 0.03)
-                        O2Scope.ChO2.Series(2).Points.AddXY((CInt(i * 5)) / 255, o2min(i) - 0.03)
+                        O2Scope.ChO2.Series(1).Points.AddXY(i * 5 / 255, O2max(i) + 0.03)
+                        O2Scope.ChO2.Series(2).Points.AddXY(i * 5 / 255, o2min(i) - 0.03)
                     Next i
                 End If
 
@@ -542,7 +542,7 @@ Partial Public Class PowShft
                 readata(i) = COMport.ReadByte
             Next i
 
-            If readata(1) <> "90" Then 'if the synch is off, then get back into synch
+            If readata(1) <> 90 Then 'if the synch is off, then get back into synch
                 COMport.ReadTo("Z")
                 readata(1) = 90
                 For i = 2 To 17
@@ -619,8 +619,6 @@ Partial Public Class PowShft
             ccv.WriteLine("Reserved,0")
             ccv.WriteLine("Reserved,0")
             ccv.WriteLine("Reserved,0")
-            ccv.Close()
-            ccv.Dispose()
         End Using
         End
 

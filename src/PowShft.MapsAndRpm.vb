@@ -245,15 +245,15 @@ Partial Public Class PowShft
         rf(4) = 100
         rf(5) = 100
         ButRelo.PerformClick()
-        frpm.TBR1.Text = CStr(rb(1) * 100)
+        frpm.TBR1.Text = rb(1) * 100
         frpm.TBRF1.Text = (rf(1) * 0.5) + 50
-        frpm.TBR2.Text = CStr(rb(2) * 100)
+        frpm.TBR2.Text = rb(2) * 100
         frpm.TBRF2.Text = (rf(2) * 0.5) + 50
-        frpm.TBR3.Text = CStr(rb(3) * 100)
+        frpm.TBR3.Text = rb(3) * 100
         frpm.TBRF3.Text = (rf(3) * 0.5) + 50
-        frpm.TBR4.Text = CStr(rb(4) * 100)
+        frpm.TBR4.Text = rb(4) * 100
         frpm.TBRF4.Text = (rf(4) * 0.5) + 50
-        frpm.TBR5.Text = CStr(rb(5) * 100)
+        frpm.TBR5.Text = rb(5) * 100
         frpm.TBRF5.Text = (rf(5) * 0.5) + 50
         rpmredraw = True
     End Sub
@@ -315,7 +315,7 @@ Partial Public Class PowShft
                 ' by the culture), so it is stripped first. The limit is stored as 600000 / rpm, e.g.
                 ' 6000 rpm gives 100. A blank or "OFF" box gives 0, which is sent as 0 and read
                 ' back as "OFF".
-                rb(5) = Math.Round(600000 / Val(frpm.TBV5.Text.ToString.Replace(Globalization.NumberFormatInfo.CurrentInfo.NumberGroupSeparator, "")))
+                rb(5) = Math.Round(600000 / Val(frpm.TBV5.Text.Replace(Globalization.NumberFormatInfo.CurrentInfo.NumberGroupSeparator, "")))
                 If rb(5) > 255 Then rb(5) = 255
             Else
                 rb(5) = 0
@@ -352,7 +352,7 @@ Partial Public Class PowShft
             For i = 1 To 5
                 Try
                     rb(i) = COMport.ReadByte
-                Catch b As Exception
+                Catch ex As Exception
                     MsgBox("Serial Com Problem RPM Bins.")
                     COMport.Write("V")
                     verb = True
@@ -371,7 +371,7 @@ Partial Public Class PowShft
             For i = 1 To 5
                 Try
                     rf(i) = COMport.ReadByte
-                Catch b As Exception
+                Catch ex As Exception
                     MsgBox("Serial Com Problem RPM Facts.")
                     COMport.Write("V")
                     verb = True
@@ -385,15 +385,15 @@ Partial Public Class PowShft
                 frpm.Chart1.Series(0).Points.AddXY(rb(i) * 100, (rf(i) / 2) + 50)
             Next
 
-            frpm.TBR1.Text = CStr(rb(1) * 100)
+            frpm.TBR1.Text = rb(1) * 100
             frpm.TBRF1.Text = (rf(1) * 0.5) + 50
-            frpm.TBR2.Text = CStr(rb(2) * 100)
+            frpm.TBR2.Text = rb(2) * 100
             frpm.TBRF2.Text = (rf(2) * 0.5) + 50
-            frpm.TBR3.Text = CStr(rb(3) * 100)
+            frpm.TBR3.Text = rb(3) * 100
             frpm.TBRF3.Text = (rf(3) * 0.5) + 50
-            frpm.TBR4.Text = CStr(rb(4) * 100)
+            frpm.TBR4.Text = rb(4) * 100
             frpm.TBRF4.Text = (rf(4) * 0.5) + 50
-            frpm.TBR5.Text = CStr(rb(5) * 100)
+            frpm.TBR5.Text = rb(5) * 100
             frpm.TBRF5.Text = (rf(5) * 0.5) + 50
 
             Threading.Thread.Sleep(20)
@@ -404,7 +404,7 @@ Partial Public Class PowShft
             For i = 1 To 5
                 Try
                     rb(i) = COMport.ReadByte
-                Catch b As Exception
+                Catch ex As Exception
                     MsgBox("Serial Com Problem Rev Limit.")
                     COMport.Write("V")
                     verb = True
@@ -416,9 +416,9 @@ Partial Public Class PowShft
             Threading.Thread.Sleep(10)
             COMport.DiscardInBuffer()
             frpm.TBv1.Text = ((rb(1) * 5) / 255).ToString("n2")
-            frpm.TBV2.Text = CStr((rb(2) + 1) * 100)
-            frpm.TbV3.Text = CStr(rb(3) / 10)
-            frpm.TBV4.Text = CStr((rb(4) * 0.5) + 50)
+            frpm.TBV2.Text = (rb(2) + 1) * 100
+            frpm.TbV3.Text = rb(3) / 10
+            frpm.TBV4.Text = (rb(4) * 0.5) + 50
 
             ' Zero means the limiter is off, which also avoids dividing by zero.
             If rb(5) <> 0 Then
@@ -472,8 +472,8 @@ Partial Public Class PowShft
         Fo2.TBO2l.Text = ((o2lv * 5) / 255).ToString("N2")
         Fo2.TBO2h.Text = ((o2hv * 5) / 255).ToString("N2")
         Fo2.TBO2s.Text = ((o2sv * 5) / 255).ToString("N2")
-        Fo2.TBO2p.Text = CStr(o2p * 100)
-        Fo2.TBO2d.Text = CStr(200 - o2d)
+        Fo2.TBO2p.Text = o2p * 100
+        Fo2.TBO2d.Text = 200 - o2d
 
         If tb(0, 5) <> tb(0, 1) Then
             Fo2.TBTPSi.Text = ((100 * (tpsi - tb(0, 1))) _
@@ -487,7 +487,7 @@ Partial Public Class PowShft
 
         Fo2.LTPSi.Text = ((tpsi * 5) / 255).ToString("N2")
         Fo2.LTPSr.Text = ((tpsr * 5) / 255).ToString("N2")
-        Fo2.TBwt.Text = CStr(twarm)
+        Fo2.TBwt.Text = twarm
         Fo2.O2DC1.Text = 50.ToString("N2")
         Fo2.O2DC2.Text = 50.ToString("N2")
         Fo2.O2DC3.Text = 50.ToString("N2")

@@ -220,12 +220,12 @@ Partial Public Class PowShft
             scope = True
             stime = time
             ' Chart1 must have at least seven series. stime marks the start of the 0–30 window.
-            For i = 0 To 6 Step 1
+            For i = 0 To 6
                 fscope.Chart1.Series(i).Points.Clear()
 
             Next
-            fscope.Chart1.ChartAreas(0).AxisX.Minimum = Int(0)
-            fscope.Chart1.ChartAreas(0).AxisX.Maximum = Int(30)
+            fscope.Chart1.ChartAreas(0).AxisX.Minimum = 0
+            fscope.Chart1.ChartAreas(0).AxisX.Maximum = 30
         End If
     End Sub
     Private Sub Ftpsman_AbortFTM() Handles ftpsman.abortFTM
@@ -287,7 +287,7 @@ Partial Public Class PowShft
             COMport.Write(b, 0, 2)
             Thread.Sleep(50)
             sw.Write(0)
-            For j = 1 To 5 Step 1
+            For j = 1 To 5
                 ' If a read fails, the field stays blank. On load, Val turns a blank into 0.
                 tempstr(j) = " "
                 Try
@@ -302,13 +302,13 @@ Partial Public Class PowShft
             COMport.DiscardInBuffer()
             COMport.DiscardOutBuffer()
 
-            For i = 1 To 3 Step 1
+            For i = 1 To 3
                 b(0) = &H44
                 b(1) = i
                 COMport.Write(b, 0, 2)
                 Thread.Sleep(50)
                 sw.Write(i)
-                For j = 1 To 5 Step 1
+                For j = 1 To 5
                     tempstr(j) = " "
                     Try
                         tempstr(j) = COMport.ReadByte
@@ -326,13 +326,13 @@ Partial Public Class PowShft
                 COMport.DiscardOutBuffer()
             Next
 
-            For i = 9 To 17 Step 1
+            For i = 9 To 17
                 b(0) = &H44
                 b(1) = i
                 COMport.Write(b, 0, 2)
                 Thread.Sleep(50)
                 sw.Write(i)
-                For j = 1 To 5 Step 1
+                For j = 1 To 5
                     tempstr(j) = " "
                     Try
                         tempstr(j) = COMport.ReadByte
@@ -347,8 +347,6 @@ Partial Public Class PowShft
                 COMport.DiscardOutBuffer()
             Next
             sw.WriteLine()
-            sw.Close()
-            sw.Dispose()
         End Using
         If initmap = 2 Then COMport.Write("M")
         If initmap = 3 Then COMport.Write("m")
@@ -357,15 +355,13 @@ Partial Public Class PowShft
     End Sub
 
     Private Sub ButLoad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButLoad.Click
-        Dim progload As OpenFileDialog = New OpenFileDialog
+        Dim progload As New OpenFileDialog
         With progload
             .FileName = filesav
             .DefaultExt = "CSV"
             .Filter = "CSV|*.csv"
             .Title = "Select Strecher Calibration File"
-            Dim dr As DialogResult
-            dr = .ShowDialog()
-            If dr = DialogResult.OK Then
+            If .ShowDialog() = DialogResult.OK Then
                 filesav = .FileName
                 If verb = True Then COMport.Write("v")
                 Thread.Sleep(350)
@@ -397,7 +393,7 @@ Partial Public Class PowShft
                     b(6) = Val(s)
                     COMport.Write(b, 0, 7)
                     Thread.Sleep(50)
-                    For i = 1 To 3 Step 1
+                    For i = 1 To 3
                         b(0) = &H4C 'L
                         s = sw.ReadLine
                         b(1) = Val(s)
@@ -434,8 +430,6 @@ Partial Public Class PowShft
                         COMport.Write(b, 0, 7)
                         Thread.Sleep(50)
                     Next
-                    sw.Close()
-                    sw.Dispose()
                 End Using
                 ' "V" is sent only if streaming was on when the load started.
                 If verb = True Then COMport.Write("V")

@@ -53,7 +53,7 @@ Partial Public Class PowShft
                     ' Val reads only the leading digits ("3 x" gives 3, no digits gives 0), so the
                     ' port never throws. The baud on the next value uses CInt and throws on
                     ' non-numeric text.
-                    compt = CInt(Val(Mid(s, InStr(s, ",") + 1, Len(s) - 1)))
+                    compt = Val(Mid(s, InStr(s, ",") + 1, Len(s) - 1))
                     s = r.ReadLine
                     compBR = CInt(Mid(s, InStr(s, ",") + 1, Len(s) - 1))
                     s = r.ReadLine
@@ -67,8 +67,6 @@ Partial Public Class PowShft
                     If autoport Then
                         CBautoPort.Checked = True
                     End If
-                    r.Close()
-                    r.Dispose()
                     ' Leaving the Using here also skips the "Does Not Exist" message and the
                     ' defaults() call below, which would otherwise overwrite the values just read.
                     GoTo skipdefault
