@@ -1,5 +1,4 @@
 Partial Public Class PowShft
-    Inherits System.Windows.Forms.Form
 
     Private Sub ButBoostFact_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButBoostFact.Click
         If fboost.Visible Then

@@ -1,5 +1,4 @@
 Partial Class PowShft
-    Inherits System.Windows.Forms.Form
 
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents ComBox As System.Windows.Forms.TextBox

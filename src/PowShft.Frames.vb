@@ -1,5 +1,4 @@
 Partial Public Class PowShft
-    Inherits System.Windows.Forms.Form
 
     Private Sub main()
         ''''''''''time is almost final for next revision sub.

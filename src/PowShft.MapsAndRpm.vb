@@ -1,10 +1,4 @@
-Imports System.Windows.Forms
-Imports System.Drawing.Text
-Imports System.Drawing.Printing
-
 Partial Public Class PowShft
-    Inherits System.Windows.Forms.Form
-
 
     Private Sub ButPort_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButPort.Click
         serports = ""

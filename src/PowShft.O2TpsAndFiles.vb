@@ -1,7 +1,6 @@
 Imports System.Threading
 
 Partial Public Class PowShft
-    Inherits System.Windows.Forms.Form
 
     Private Sub ButO2F_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButO2F.Click
         Dim comError As Boolean = False

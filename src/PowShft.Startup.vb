@@ -3,7 +3,6 @@ Imports System.Windows.Forms.DataVisualization.Charting
 Imports System.Math
 
 Partial Public Class PowShft
-    Inherits System.Windows.Forms.Form
 
     Private WithEvents frpm As New Frpm
     Private WithEvents Fo2 As New FO2

@@ -1,8 +1,3 @@
-Imports System.IO 'Para manipulaçao do arquivo salvo
-Imports System.IO.Ports 'Para manipulaçao da comunicaçao serial
-Imports System.Drawing.Point
-Imports System.Threading
-Imports System.Timers
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class PowShft
     Inherits System.Windows.Forms.Form
