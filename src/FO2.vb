@@ -3,7 +3,7 @@
 ''' box.
 ''' </summary>
 Public Class FO2
-Event auto2()
+Event autoO2()
 Event closefo2()
 Event abortFO2()
     Private Sub FO2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -12,7 +12,7 @@ Event abortFO2()
 
 
     Private Sub ButAO2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButAO2.Click
-        RaiseEvent auto2()
+        RaiseEvent autoO2()
 
     End Sub
 

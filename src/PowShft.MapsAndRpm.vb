@@ -449,7 +449,7 @@ Partial Public Class PowShft
         End If
     End Sub
 
-    Private Sub Fo2_Auto2() Handles Fo2.auto2
+    Private Sub Fo2_AutoO2() Handles Fo2.autoO2
         ' The idle threshold is the closed-throttle point + 7 counts. The other threshold sits at
         ' 85% of the closed-to-open span and is rounded to an Integer.
         tpsi = tb(0, 1) + 7
