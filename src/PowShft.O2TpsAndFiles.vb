@@ -286,7 +286,7 @@ Partial Public Class PowShft
             COMport.Write(b, 0, 2)
             Thread.Sleep(50)
             sw.Write(0)
-            For j = 1 To 5
+            For j = 1 To binmax
                 ' If a read fails, the field stays blank. On load, Val turns a blank into 0.
                 tempstr(j) = " "
                 Try
@@ -301,13 +301,13 @@ Partial Public Class PowShft
             COMport.DiscardInBuffer()
             COMport.DiscardOutBuffer()
 
-            For i = 1 To 3
+            For i = 1 To mapmax
                 b(0) = &H44
                 b(1) = i
                 COMport.Write(b, 0, 2)
                 Thread.Sleep(50)
                 sw.Write(i)
-                For j = 1 To 5
+                For j = 1 To binmax
                     tempstr(j) = " "
                     Try
                         tempstr(j) = COMport.ReadByte
@@ -331,7 +331,7 @@ Partial Public Class PowShft
                 COMport.Write(b, 0, 2)
                 Thread.Sleep(50)
                 sw.Write(i)
-                For j = 1 To 5
+                For j = 1 To binmax
                     tempstr(j) = " "
                     Try
                         tempstr(j) = COMport.ReadByte
@@ -392,7 +392,7 @@ Partial Public Class PowShft
                     b(6) = Val(s)
                     COMport.Write(b, 0, 7)
                     Thread.Sleep(50)
-                    For i = 1 To 3
+                    For i = 1 To mapmax
                         b(0) = &H4C 'L
                         s = sw.ReadLine
                         b(1) = Val(s)
